@@ -67,6 +67,7 @@ Public Class uc_Form1
                     My.Computer.FileSystem.WriteAllText(X, output(i), False)
                     MemoEdit2.EditValue &= output(i) & vbCrLf & "-----------------------------------------------------------------------------------" & vbCrLf
                 Next
+                xf_main.spl_κλεισε()
 
                 ' The output folder is opened only when at least one document was produced.
                 If output.Count > 0 Then
@@ -220,8 +221,6 @@ Public Class uc_Form1
 
         Dim fileInfo As New System.IO.FileInfo(filePath)
 
-        ' EPPlus throws when a package is opened before LicenseContext is set.
-        ExcelPackage.LicenseContext = LicenseContext.Commercial
 
         Using package As New ExcelPackage(fileInfo)
             ' Only the first worksheet is read.

@@ -182,10 +182,15 @@ Public Class xf_main
                 Return True
             End If
             ' The adapter IDs are written to _tmp.txt and opened with the default program so the
-            ' user can pass them on when asking for a key.
+            ' user can pass them on when asking for a key; where it can't be opened, the prompt
+            ' still comes.
             Dim tmp_path = My.Application.Info.DirectoryPath & "\_tmp.txt"
             My.Computer.FileSystem.WriteAllText(tmp_path, allAdaptersIDs, False)
-            Process.Start(tmp_path)
+            Try
+                Process.Start(tmp_path)
+            Catch ex As Exception
+
+            End Try
             fileActivationKey = InputBox(String.Empty, "Κωδικός ενεργοποίησης", fileActivationKey)
             ' Only a four-character entry loops again, with the ID list cleared so it is not
             ' appended twice. Cancel or any other length ends with False.

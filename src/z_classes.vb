@@ -17,6 +17,17 @@ Public Class TradeDocumentDS
     Public Property ESFILineSpecialAccounts() As List(Of ESFILineSpecialAccount)
 End Class
 
+''' <summary>
+''' Root of the serialized cash document: one header plus the list of liquidity-account lines.
+''' </summary>
+Public Class CashDocument
+    <Xml.Serialization.XmlElement("ESFIDocumentCash")>
+    Public Property ESFIDocumentCash() As ESFIDocumentCash
+    <Xml.Serialization.XmlArray("ESFILineLiquidityAccounts")>
+    <Xml.Serialization.XmlArrayItem("ESFILineLiquidityAccount")>
+    Public Property ESFILineLiquidityAccounts() As List(Of ESFILineLiquidityAccount)
+End Class
+
 Public Class ESFIDocumentTrade
     Public Property FADDocumentTypeGID As String
     Public Property FADDocumentSeriesGID As String

@@ -155,7 +155,7 @@ Module mdl_πινακακια
         Try
             Dim χρ As String = Convert.ToString(Year(Ημερομηνία))
             Dim μην As String = Right("0" & Convert.ToString(Month(Ημερομηνία)), 2)
-            Dim ημ As String = Right("0" & Convert.ToString(Day(Ημερομηνία)), 2)
+            Dim ημ As String = Right("0" & Convert.ToString(DateAndTime.Day(Ημερομηνία)), 2)
             ' Style 102 of SQL Server's CONVERT. The value is spliced into the SQL text as a
             ' literal and the time of day is dropped; month and day are zero-padded, so month 3
             ' becomes "03".

@@ -1,0 +1,27 @@
+''' <summary>
+''' The cash accounts are the defaults' _ΛογαριασμόςΤαμείουGUID list; saving it keeps the other
+''' defaults as they are.
+''' </summary>
+Public Class uc_fLiquidityAccountGID
+    Inherits uc_αντιστοιχίσεις(Of fLiquidityAccountGID)
+
+    Public Sub New()
+        MyBase.New("προεπιλογές.xml")
+    End Sub
+
+    Protected Overrides Function φέρε() As List(Of fLiquidityAccountGID)
+        Dim dt As προεπιλογέςClass = New προεπιλογέςClass
+        dt = dt.φέρε
+        If dt Is Nothing OrElse dt._ΛογαριασμόςΤαμείουGUID Is Nothing Then Return New List(Of fLiquidityAccountGID)
+        Return dt._ΛογαριασμόςΤαμείουGUID
+    End Function
+
+    Protected Overrides Sub αποθήκευσε(ByVal items As List(Of fLiquidityAccountGID))
+        Dim dt As προεπιλογέςClass = New προεπιλογέςClass
+        dt = dt.φέρε
+        If dt Is Nothing Then dt = New προεπιλογέςClass
+        dt._ΛογαριασμόςΤαμείουGUID = items
+        dt.ΑποθηκευσεΣεΑρχείο(dt)
+    End Sub
+
+End Class
