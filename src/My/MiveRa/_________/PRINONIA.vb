@@ -148,7 +148,8 @@ Module mdl_πινακακια
 
             Return mm
         Catch ex As Exception
-            Return Space(Μήκος - 1) & "0"
+            ' With Μήκος 0, no padding, the fallback is "0" alone.
+            Return Space(Math.Max(Μήκος - 1, 0)) & "0"
         End Try
     End Function
     Public Function γιαSQLημερομηνια(ByVal Ημερομηνία As Date) As String
@@ -235,8 +236,10 @@ Module mdl_πινακακια
                 δεκαδικά = φερεΑριθμόDouble(Mid(αριθμος, ind + 1))
                 ' ll counts the digits after the separator, leading zeros included, so the
                 ' fraction keeps its place value: "1.05" gives ακέραια 1, δεκαδικά 5, ll 2, and 1
-                ' + 5/100 = 1.05.
+                ' + 5/100 = 1.05. A negative number takes the fraction with its sign, so "-1.05"
+                ' gives -1 - 5/100.
                 Dim ll As Integer = αριθμος.ToString.Length - ind
+                If αριθμος.ToString.Trim.StartsWith("-") Then δεκαδικά = -δεκαδικά
                 κεφάλαιο = ακέραια + (δεκαδικά / (10 ^ ll))
             End If
 
