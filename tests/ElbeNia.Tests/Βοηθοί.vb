@@ -60,4 +60,9 @@ Module Βοηθοί
         End Using
     End Sub
 
+    ''' <summary>Calls a method of the program, private ones too, as its own code does.</summary>
+    Function Κάλεσε(target As Object, method As String, ParamArray args As Object()) As Object
+        Return target.GetType().GetMethod(method, BindingFlags.Instance Or BindingFlags.Public Or BindingFlags.NonPublic).Invoke(target, args)
+    End Function
+
 End Module
