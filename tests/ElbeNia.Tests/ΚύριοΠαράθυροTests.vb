@@ -7,10 +7,13 @@ Public Class ΚύριοΠαράθυροTests
     <InlineData("Εμπορικοί λογαριασμοί", GetType(uc_fTradeAccountGID))>
     <InlineData("Χρηματικοί λογαριασμοί", GetType(uc_fLiquidityAccountGID))>
     <InlineData("Κωδικοί οντοτήτων", GetType(uc_fItemGID_and_fSpecialAccountGID))>
-    Sub ΚάθεΕπιλογήΑνοίγειΤηνΟθόνηΤης(κείμενο As String, οθόνη As Type)
+    Sub ΚάθεΕπιλογήΑνοίγειΤηνΟθόνηΤηςΚαιΤοΚλείσιμοΤηνΚλείνει(κείμενο As String, οθόνη As Type)
         Dim screen = Άνοιξε(κείμενο)
         Assert.IsType(οθόνη, screen)
         Assert.Equal(DockStyle.Fill, screen.Dock)
+        Dim κλείσιμο = screen.GetType().GetProperty("κλεισιμοBarButtonItem", Reflection.BindingFlags.Instance Or Reflection.BindingFlags.NonPublic)
+        CType(κλείσιμο.GetValue(screen), DevExpress.XtraBars.BarItem).PerformClick()
+        Assert.Empty(Global.ElbeNia.My.MyProject.Forms.xf_main.FluentDesignFormContainer1.Controls)
     End Sub
 
     <Fact>
