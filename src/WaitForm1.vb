@@ -1,10 +1,5 @@
 Public Class WaitForm1
 
-    Public Overrides Sub SetCaption(ByVal caption As String)
-        MyBase.SetCaption(caption)
-        Me.captionLabel.Text = caption
-    End Sub
-
     Public Overrides Sub SetDescription(ByVal description As String)
         MyBase.SetDescription(description)
         Me.descriptionLabel.Text = description

@@ -6,9 +6,6 @@ Namespace DevExpress.XtraWaitForm
     Public Class WaitForm
         Inherits XtraEditors.XtraForm
 
-        Public Overridable Sub SetCaption(caption As String)
-        End Sub
-
         Public Overridable Sub SetDescription(description As String)
         End Sub
 
