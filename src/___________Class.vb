@@ -45,6 +45,12 @@ Public Class προεπιλογέςClass
             MsgBox(ex.ToString)
         End Try
     End Sub
+    ''' <summary>
+    ''' The stored defaults, or new empty ones when none are stored.
+    ''' </summary>
+    Shared Function φέρεΉΝέες() As προεπιλογέςClass
+        Return If(New προεπιλογέςClass().φέρε, New προεπιλογέςClass)
+    End Function
     Function φέρε() As προεπιλογέςClass
         Try
             Dim xmlFile As String

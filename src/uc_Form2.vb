@@ -12,20 +12,13 @@ Public Class uc_Form2
     ''' </summary>
     Public Sub New()
         Me.InitializeComponent()
-        Dim dt As προεπιλογέςClass = φέρεΠροεπιλογές()
+        Dim dt As προεπιλογέςClass = προεπιλογέςClass.φέρεΉΝέες()
         epsilonnetΠληρωμές_csvButtonEdit.EditValue = dt.ΑρχείοCSV_ΠληρωμέςEpsilon
         entersoftΠληρωμές_xmlButtonEdit.EditValue = dt.ΑρχείοXML_ΠληρωμέςEntersoft
         τυποςΠαρTextEdit.EditValue = dt.FADDocumentTypeGID
         σειραTextEdit.EditValue = dt.FADDocumentSeriesGID
         ΗμερομηνίαDateEdit.EditValue = Date.Today
     End Sub
-
-    Private Function φέρεΠροεπιλογές() As προεπιλογέςClass
-        Dim dt As προεπιλογέςClass = New προεπιλογέςClass
-        dt = dt.φέρε
-        If dt Is Nothing Then dt = New προεπιλογέςClass
-        Return dt
-    End Function
 
     Private Sub μετατροπηCSVΣεXMLSimpleButton_Click(sender As Object, e As EventArgs) Handles μετατροπηCSVΣεXMLSimpleButton.Click
         Try
@@ -108,7 +101,7 @@ Public Class uc_Form2
 
     Private Function μετέτρεψε_EpsilonCSV_Σε_EntersoftXML(Γραμμές As List(Of ExcelRecordClass)) As List(Of String)
         Dim result As New List(Of String)
-        Dim προ As προεπιλογέςClass = φέρεΠροεπιλογές()
+        Dim προ As προεπιλογέςClass = προεπιλογέςClass.φέρεΉΝέες()
         Dim serializer As New Xml.Serialization.XmlSerializer(GetType(CashDocument))
         For Each GV As ExcelRecordClass In Γραμμές
             Dim esfi As New ESFIDocumentCash With {
@@ -169,13 +162,13 @@ Public Class uc_Form2
     ''' accounts; an empty string means no match.
     ''' </summary>
     Private Function φερεFLiquidityAccountGID(excel As String) As String
-        Dim accounts As List(Of fLiquidityAccountGID) = φέρεΠροεπιλογές()._ΛογαριασμόςΤαμείουGUID
+        Dim accounts As List(Of fLiquidityAccountGID) = προεπιλογέςClass.φέρεΉΝέες()._ΛογαριασμόςΤαμείουGUID
         Dim item As fLiquidityAccountGID = If(accounts, New List(Of fLiquidityAccountGID)).Find(Function(x) x.excel = excel)
         Return If(item Is Nothing, String.Empty, item.entersoft)
     End Function
 
     Private Sub αποθήκευσηΠροεπιλογών()
-        Dim dt As προεπιλογέςClass = φέρεΠροεπιλογές()
+        Dim dt As προεπιλογέςClass = προεπιλογέςClass.φέρεΉΝέες()
         With dt
             .ΑρχείοCSV_ΠληρωμέςEpsilon = epsilonnetΠληρωμές_csvButtonEdit.EditValue.ToString
             .ΑρχείοXML_ΠληρωμέςEntersoft = entersoftΠληρωμές_xmlButtonEdit.EditValue.ToString

@@ -10,16 +10,11 @@ Public Class uc_fLiquidityAccountGID
     End Sub
 
     Protected Overrides Function φέρε() As List(Of fLiquidityAccountGID)
-        Dim dt As προεπιλογέςClass = New προεπιλογέςClass
-        dt = dt.φέρε
-        If dt Is Nothing OrElse dt._ΛογαριασμόςΤαμείουGUID Is Nothing Then Return New List(Of fLiquidityAccountGID)
-        Return dt._ΛογαριασμόςΤαμείουGUID
+        Return If(προεπιλογέςClass.φέρεΉΝέες()._ΛογαριασμόςΤαμείουGUID, New List(Of fLiquidityAccountGID))
     End Function
 
     Protected Overrides Sub αποθήκευσε(ByVal items As List(Of fLiquidityAccountGID))
-        Dim dt As προεπιλογέςClass = New προεπιλογέςClass
-        dt = dt.φέρε
-        If dt Is Nothing Then dt = New προεπιλογέςClass
+        Dim dt As προεπιλογέςClass = προεπιλογέςClass.φέρεΉΝέες()
         dt._ΛογαριασμόςΤαμείουGUID = items
         dt.ΑποθηκευσεΣεΑρχείο(dt)
     End Sub

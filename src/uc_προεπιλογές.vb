@@ -6,10 +6,7 @@ Public Class uc_προεπιλογές
 
     Public Sub New()
         Me.InitializeComponent()
-        Dim dt As προεπιλογέςClass = New προεπιλογέςClass
-        dt = dt.φέρε
-        If dt Is Nothing Then dt = New προεπιλογέςClass
-        PropertyGridControl1.SelectedObject = dt
+        PropertyGridControl1.SelectedObject = προεπιλογέςClass.φέρεΉΝέες()
     End Sub
 
     Private Sub αποθηκευσηBarButtonItem_ItemClick(sender As Object, e As DevExpress.XtraBars.ItemClickEventArgs) Handles αποθηκευσηBarButtonItem.ItemClick
