@@ -1,6 +1,6 @@
 ' Stand-in for DevExpress.XtraGrid and DevExpress.XtraVerticalGrid (DevExpress is served by no
 ' registry here), on WinForms: the grid shows and edits its DataSource in a DataGridView, its view
-' works on the focused row, and the property grid is WinForms' PropertyGrid.
+' works on the selected rows, and the property grid is WinForms' PropertyGrid.
 Namespace DevExpress.XtraGrid
 
     ''' <summary>
@@ -82,11 +82,19 @@ Namespace DevExpress.XtraGrid
             showing = False
         End Sub
 
-        ''' <summary>Removes the focused row's item from the data source.</summary>
-        Friend Sub DeleteFocusedRow()
+        ''' <summary>
+        ''' Removes the items of the rows that the user selected, by a row's header or by one of
+        ''' its cells; the new-item row stays. Under Mono a header click selects its row without
+        ''' moving the current cell there.
+        ''' </summary>
+        Friend Sub DeleteSelectedRows()
             Dim items = ListBindingHelper.GetList(dataSourceField)
-            If Grid.CurrentRow Is Nothing OrElse Grid.CurrentRow.Index >= items.Count Then Return
-            items.RemoveAt(Grid.CurrentRow.Index)
+            Dim rows = Grid.SelectedCells.Cast(Of DataGridViewCell)().Select(Function(c) c.RowIndex).
+                Concat(Grid.SelectedRows.Cast(Of DataGridViewRow)().Select(Function(r) r.Index)).
+                Where(Function(i) i < items.Count).Distinct().OrderByDescending(Function(i) i).ToList()
+            For Each i In rows
+                items.RemoveAt(i)
+            Next
             If Not TypeOf dataSourceField Is IBindingList Then ShowRows()
         End Sub
 
@@ -156,7 +164,7 @@ Namespace DevExpress.XtraGrid.Views.Grid
         Public ReadOnly Property Columns As New Columns.GridColumnCollection
 
         Public Sub DeleteSelectedRows()
-            GridControl.DeleteFocusedRow()
+            GridControl.DeleteSelectedRows()
         End Sub
 
         Public Sub CloseEditor()

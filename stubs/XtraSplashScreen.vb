@@ -1,6 +1,7 @@
 ' Stand-in for DevExpress.XtraSplashScreen and DevExpress.XtraWaitForm (DevExpress is served by no
 ' registry here), on WinForms: the manager shows the wait form of the given type on the caller's
-' thread and hands it the description and the commands.
+' thread, hands it the description and the commands, and has it painted while the caller holds the
+' thread, without running the user's clicks and keys.
 Namespace DevExpress.XtraWaitForm
 
     Public Class WaitForm
@@ -25,6 +26,7 @@ Namespace DevExpress.XtraSplashScreen
 
     Public Class SplashScreenManager
         Inherits Component
+        Implements IMessageFilter
         Private ReadOnly waitFormType As Type
         Private waitForm As XtraWaitForm.WaitForm
         Public Property ClosingDelay As Integer
@@ -45,18 +47,36 @@ Namespace DevExpress.XtraSplashScreen
             If SplashFormStartPosition = SplashFormStartPosition.CenterScreen Then waitForm.StartPosition = FormStartPosition.CenterScreen
             waitForm.TopMost = True
             waitForm.Show()
-            waitForm.Refresh()
+            PaintWaitForm()
         End Sub
 
         Public Sub SetWaitFormDescription(description As String)
             waitForm.SetDescription(description)
-            waitForm.Refresh()
+            PaintWaitForm()
         End Sub
 
         Public Sub SendCommand(cmd As [Enum], arg As Object)
             waitForm.ProcessCommand(cmd, arg)
-            waitForm.Refresh()
+            PaintWaitForm()
         End Sub
+
+        ''' <summary>
+        ''' The caller holds the UI thread while the wait form shows, so the waiting messages are
+        ''' handled here, those of the mouse and the keyboard dropped.
+        ''' </summary>
+        Private Sub PaintWaitForm()
+            Application.AddMessageFilter(Me)
+            Try
+                Application.DoEvents()
+            Finally
+                Application.RemoveMessageFilter(Me)
+            End Try
+        End Sub
+
+        ''' <summary>The window frame's mouse messages, the keyboard's and the mouse's.</summary>
+        Private Function IsUserInput(ByRef m As Message) As Boolean Implements IMessageFilter.PreFilterMessage
+            Return m.Msg >= &HA0 AndAlso m.Msg <= &HAD OrElse m.Msg >= &H100 AndAlso m.Msg <= &H109 OrElse m.Msg >= &H200 AndAlso m.Msg <= &H20E
+        End Function
 
         Public Sub CloseWaitForm()
             waitForm.Close()
