@@ -77,6 +77,7 @@ Public Class uc_Form1
 
             αποθήκευσηΠροεπιλογών()
         Catch ex As Exception
+            xf_main.spl_κλεισε()
             MsgBox(ex.ToString)
         End Try
     End Sub
@@ -247,9 +248,10 @@ Public Class uc_Form1
 
                     data.Add(record)
                 Catch ex As Exception
-                    ' A row whose conversion fails is reported and left out, and reading goes on
-                    ' with the next row.
+                    ' A row whose conversion fails is reported and the whole file is refused: no
+                    ' rows are returned, so no document is written without that row's amounts.
                     MsgBox(ex.ToString)
+                    Return New List(Of ExcelRecordClass)()
                 End Try
             Next
         End Using
@@ -346,6 +348,8 @@ Public Class uc_Form1
         Next
 
         ' This serializes the final group, which the key change inside the loop never reaches.
+        ' With no rows there is no group, and nothing is written.
+        If arthro_entersoft Is Nothing Then Return result
         serializer = New System.Xml.Serialization.XmlSerializer(GetType(TradeDocumentDS))
         Using writer As New StringWriter()
             serializer.Serialize(writer, arthro_entersoft)

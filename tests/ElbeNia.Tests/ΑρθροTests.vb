@@ -78,6 +78,23 @@ Public Class ΑρθροTests
     End Sub
 
     <Fact>
+    Sub ΠοσόΠουΔενΕίναιΑριθμόςΑπορρίπτειΤοΑρχείο()
+        Using package As New ExcelPackage(New FileInfo(xlsx))
+            package.Workbook.Worksheets(0).Cells(4, 8).Value = "διακόσια"
+            package.Save()
+        End Using
+        Assert.Contains("FormatException", Assert.Single(Μετατροπή()))
+        Assert.Empty(Έγγραφα())
+    End Sub
+
+    <Fact>
+    Sub ΑνΛείπειΟΦάκελοςΤοΛάθοςΦαίνεταιΚαιΗΑναμονήΚλείνει()
+        Dim said = Μετατροπή(Sub(screen) screen.entersoftΑρθρο_xlsxButtonEdit.EditValue = Path.Combine(έξοδος, "λείπει"))
+        Assert.Contains("DirectoryNotFoundException", Assert.Single(said))
+        Assert.False(Global.ElbeNia.My.MyProject.Forms.xf_main.SplashScreenManager1.IsSplashFormVisible)
+    End Sub
+
+    <Fact>
     Sub ΚενόςΤύποςΠαραστατικούΖητείταιΚαιΣταματά()
         Dim said = Μετατροπή(Sub(screen) screen.τυποςΠαρTextEdit.EditValue = "")
         Assert.Contains("Συμπληρώστε τύπο παραστατικού", Assert.Single(said))

@@ -32,15 +32,14 @@ Module mdl_πινακακια
 
     Public Function Base64ToImage1οςΤρόπος(ByVal base64Image As String) As Image
         ' Invalid Base64 throws FormatException and bytes that are not an image throw
-        ' ArgumentException; both reach the caller.
-        Using m As IO.MemoryStream = New MemoryStream(Convert.FromBase64String(base64Image))
-            'create new memory stream that will write to base64 image
-            Dim img As Image = Image.FromStream(m, True)
-            'create new image object that will hold final image
-            Return img
-            'return image
-        End Using
-        'closes stream
+        ' ArgumentException; both reach the caller. The stream is left open, because the image
+        ' reads from it for as long as the image lives.
+        Dim m As IO.MemoryStream = New MemoryStream(Convert.FromBase64String(base64Image))
+        'create new memory stream that will write to base64 image
+        Dim img As Image = Image.FromStream(m, True)
+        'create new image object that will hold final image
+        Return img
+        'return image
     End Function
 
     Public Function Base64ToImage2οςΤροπος(ByVal base64String As String) As Image
