@@ -21,12 +21,8 @@ Module mdl_πινακακια
         Using m As IO.MemoryStream = New MemoryStream()
             image.Save(m, format)
             'save image to memory stream
-            Dim imageBytes As Byte() = m.ToArray()
-            'create array of bytes by converting memory stream to array
-            Dim base64String As String = Convert.ToBase64String(imageBytes)
-            'convert array of bytes to base64 string
-            Return base64String
-            'return converted string
+            'convert the stream's bytes to a base64 string
+            Return Convert.ToBase64String(m.ToArray())
         End Using
     End Function
 
@@ -36,10 +32,7 @@ Module mdl_πινακακια
         ' reads from it for as long as the image lives.
         Dim m As IO.MemoryStream = New MemoryStream(Convert.FromBase64String(base64Image))
         'create new memory stream that will write to base64 image
-        Dim img As Image = Image.FromStream(m, True)
-        'create new image object that will hold final image
-        Return img
-        'return image
+        Return Image.FromStream(m, True)
     End Function
 
     Public Function Base64ToImage2οςΤροπος(ByVal base64String As String) As Image
@@ -48,8 +41,7 @@ Module mdl_πινακακια
         ' Convert byte[] to Image
         Dim ms As New IO.MemoryStream(imageBytes, 0, imageBytes.Length)
         ms.Write(imageBytes, 0, imageBytes.Length)
-        Dim image As Image = Image.FromStream(ms, True)
-        Return image
+        Return Image.FromStream(ms, True)
     End Function
 
     ''' <summary>
@@ -119,7 +111,7 @@ Module mdl_πινακακια
             ' checked here and turned into Υποδιαστολή below. A whole number gets ",00", so 7
             ' becomes "7,00".
             Dim ForSQLString As String = ForSQL.ToString
-            If InStr(ForSQLString, ".") = 0 And InStr(ForSQLString, Microsoft.VisualBasic.ChrW(44)) = 0 Then ForSQLString &= ",00"
+            If InStr(ForSQLString, ".") = 0 And InStr(ForSQLString, ",") = 0 Then ForSQLString &= ",00"
             If iMήκος Then Μήκος = ForSQLString.Length
             ' Left-pads with spaces to Μήκος; a longer string loses its leftmost characters.
             Dim mm As String = Right(Space(Μήκος) & ForSQLString, Μήκος)
@@ -184,8 +176,7 @@ Module mdl_πινακακια
     ''' </summary>
     Public Function φερεΗμερομηνια(ByVal ημερομηνια As Object, ByVal σεΠεριπτωσηλαθους As Date) As Date
         Try
-            Dim x As Date = CType(ημερομηνια, Date)
-            Return x
+            Return CType(ημερομηνια, Date)
         Catch
             Return σεΠεριπτωσηλαθους
         End Try
@@ -197,8 +188,7 @@ Module mdl_πινακακια
     ''' </summary>
     Public Function φερεBoolean(ByVal αντικειμενο As Object, Optional ByVal σεΠεριπτωσηλαθος As Boolean = False) As Boolean
         Try
-            Dim x As Boolean = CType(αντικειμενο, Boolean)
-            Return x
+            Return CType(αντικειμενο, Boolean)
         Catch
             Return σεΠεριπτωσηλαθος
         End Try
@@ -255,11 +245,7 @@ Module mdl_πινακακια
     ''' </summary>
     Public Function φερεΑριθμόInteger(ByVal αριθμος As Object, Optional ByVal σεΠεριπτωσηλαθος As Integer = 0) As Integer
         Try
-
-            Dim x As Double = φερεΑριθμόDouble(αριθμος)
-            Dim y As Integer = CInt(Math.Round(x, 0))
-            Return y
-
+            Return CInt(Math.Round(φερεΑριθμόDouble(αριθμος), 0))
         Catch
             Return σεΠεριπτωσηλαθος
         End Try
@@ -270,8 +256,7 @@ Module mdl_πινακακια
     ''' </summary>
     Public Function φερεΚείμενο(ByVal obj As Object, Optional ByVal σεΠεριπτωσηλαθος As String = "") As String
         Try
-            Dim output As String
-            If IsNothing(obj) Then output = String.Empty : Return output
+            If IsNothing(obj) Then Return String.Empty
 
             Return obj.ToString
 
@@ -302,8 +287,7 @@ Module mdl_πινακακια
     ''' </summary>
     Public Function φερεGUID(ByVal _guid As Object, Optional ByVal σεΠεριπτωσηλαθος As Guid = Nothing) As Guid
         Try
-            Dim Kωδικός As Guid = CType(_guid, Guid)
-            Return Kωδικός
+            Return CType(_guid, Guid)
         Catch
             Return σεΠεριπτωσηλαθος
         End Try
@@ -321,8 +305,7 @@ Module mdl_πινακακια
             ' document without an entry there, and the CROSS JOIN repeats each row once per
             ' AppParams row. ΤιμήΜεΦΠΑ is 0 when the quantity is 0, so there is no division by
             ' zero.
-            Dim mystring As String =
-"
+            Return "
 
 
 
@@ -451,7 +434,6 @@ WHERE        (Παραστατικά.id = @ΠαραστατικόGUID)
 ORDER BY ΚινήσειςΕιδών.Σειρά
 
 "
-            Return mystring
         Catch
 
             Return String.Empty
