@@ -9,14 +9,12 @@ Public Class uc_Form1
     ''' </summary>
     Public Sub New()
         Me.InitializeComponent()
-        Dim dt As προεπιλογέςClass = New προεπιλογέςClass
-        dt = dt.φέρε
-        If dt Is Nothing Then dt = New προεπιλογέςClass
-        epsilonnetΑρθρο_xlsxButtonEdit.EditValue = dt.ΑρχείοXLSx_ΑρθροEpsilon
-        entersoftΑρθρο_xlsxButtonEdit.EditValue = dt.ΑρχείοXML_ΑρθροEntersoft
-        τυποςΠαρTextEdit.EditValue = dt.ΤύποςΠαραστατικού
-        σειραTextEdit.EditValue = dt.ΣειράΠαραστατικού
-        τυποςΓραμμήςTextEdit.EditValue = dt.ΤύποςΓραμμής
+        Dim προ As προεπιλογέςClass = προεπιλογέςClass.φέρεΉΝέες()
+        epsilonnetΑρθρο_xlsxButtonEdit.EditValue = προ.ΑρχείοXLSx_ΑρθροEpsilon
+        entersoftΑρθρο_xlsxButtonEdit.EditValue = προ.ΑρχείοXML_ΑρθροEntersoft
+        τυποςΠαρTextEdit.EditValue = προ.ΤύποςΠαραστατικού
+        σειραTextEdit.EditValue = προ.ΣειράΠαραστατικού
+        τυποςΓραμμήςTextEdit.EditValue = προ.ΤύποςΓραμμής
         ΗμερομηνίαDateEdit.EditValue = Date.Today
     End Sub
 
@@ -28,7 +26,7 @@ Public Class uc_Form1
             If ΗμερομηνίαDateEdit.EditValue Is Nothing Then συμπληρώσε += "Συμπληρώστε ημερομηνία" & vbCrLf
             If τυποςΓραμμήςTextEdit.EditValue.ToString = String.Empty Then συμπληρώσε += "Συμπληρώστε τύπο γραμμής" & vbCrLf
             ' All missing header fields are collected first and shown in a single message.
-            If συμπληρώσε.ToString <> String.Empty Then
+            If συμπληρώσε <> String.Empty Then
                 xf_main.spl_κλεισε()
                 MessageBox.Show(συμπληρώσε)
                 Return
@@ -41,8 +39,7 @@ Public Class uc_Form1
                 MessageBox.Show($"Το αρχείο '{inputFN}' δεν υπάρχει")
                 Return
             End If
-            Dim recs As New List(Of ExcelRecordClass)
-            recs = διαβασεXLSx_καιΚάνε_ListOfExcelRecordClass(inputFN)
+            Dim recs As List(Of ExcelRecordClass) = διαβασεXLSx_καιΚάνε_ListOfExcelRecordClass(inputFN)
             ' Sorting by employee, then project, keeps rows of the same pair together for the
             ' grouping in μετέτρεψε_EpsilonXLSx_Σε_EntersoftXML.
             Dim sorted As List(Of ExcelRecordClass) =
@@ -61,10 +58,9 @@ Public Class uc_Form1
                 ' keeps runs from overwriting earlier files.
                 For i As Integer = 0 To output.Count - 1
                     ' This reports progress as the current index against the last index.
-                    xf_main.spl_δειξε($"Δημιουργεία XML...{i.ToString}/{output.Count.ToString}", output.Count - 1, 0, i, True)
-                    Dim X As String
-                    X = System.IO.Path.Combine(entersoftΑρθρο_xlsxButtonEdit.EditValue.ToString, $"ΑΡΘΡΟ_{Guid.NewGuid().ToString}.xml")
-                    My.Computer.FileSystem.WriteAllText(X, output(i), False)
+                    xf_main.spl_δειξε($"Δημιουργεία XML...{i}/{output.Count}", output.Count - 1, 0, i, True)
+                    Dim αρχείοXML As String = System.IO.Path.Combine(entersoftΑρθρο_xlsxButtonEdit.EditValue.ToString, $"ΑΡΘΡΟ_{Guid.NewGuid()}.xml")
+                    My.Computer.FileSystem.WriteAllText(αρχείοXML, output(i), False)
                     MemoEdit2.EditValue &= output(i) & vbCrLf & "-----------------------------------------------------------------------------------" & vbCrLf
                 Next
                 xf_main.spl_κλεισε()
@@ -82,16 +78,16 @@ Public Class uc_Form1
         End Try
     End Sub
 
-    Private Function ελεγχοςΕλλείψεωνΟΚ(dt As List(Of ExcelRecordClass)) As Boolean
+    Private Function ελεγχοςΕλλείψεωνΟΚ(γραμμές As List(Of ExcelRecordClass)) As Boolean
         Try
             Dim s As String = String.Empty
 
-            For i As Integer = 0 To dt.Count - 1
-                Dim Κωδικός_fADProjectGID As String = dt(i).Κωδικός
+            For i As Integer = 0 To γραμμές.Count - 1
+                Dim Κωδικός_fADProjectGID As String = γραμμές(i).Κωδικός
                 If Κωδικός_fADProjectGID = String.Empty Then
                     ' i + 1 counts rows of the sorted list, so it need not match the row number in
                     ' the workbook.
-                    s &= $"Στο αρχείο excel στην {(i + 1).ToString}η γραμμή η στήλη 'Kωδικός' δεν έχει τιμή" & vbCrLf
+                    s &= $"Στο αρχείο excel στην {i + 1}η γραμμή η στήλη 'Kωδικός' δεν έχει τιμή" & vbCrLf
                 End If
                 If Κωδικός_fADProjectGID <> String.Empty Then
                     If φερεfADProjectGID(Κωδικός_fADProjectGID) = String.Empty Then
@@ -100,9 +96,9 @@ Public Class uc_Form1
                 End If
 
                 'Find fTradeAccountGID
-                Dim Κωδικός_fTradeAccountGID = dt(i).ΚωδικόςΕργαζόμενου
+                Dim Κωδικός_fTradeAccountGID = γραμμές(i).ΚωδικόςΕργαζόμενου
                 If Κωδικός_fTradeAccountGID = String.Empty Then
-                    s &= $"Στο αρχείο excel στην {(i + 1).ToString}η γραμμή η στήλη 'ΚωδικόςΕργαζόμενου' δεν έχει τιμή" & vbCrLf
+                    s &= $"Στο αρχείο excel στην {i + 1}η γραμμή η στήλη 'ΚωδικόςΕργαζόμενου' δεν έχει τιμή" & vbCrLf
                 End If
                 If Κωδικός_fTradeAccountGID <> String.Empty Then
                     If φερεFTradeAccountGID(Κωδικός_fTradeAccountGID) = String.Empty Then
@@ -115,23 +111,23 @@ Public Class uc_Form1
                 Select Case True
                     ' Select Case True with only Case Else always runs this body.
                     Case Else
-                        Dim Λογαριασμός As String = dt(i).Λογαριασμός
+                        Dim Λογαριασμός As String = γραμμές(i).Λογαριασμός
                         If Λογαριασμός = String.Empty Then
-                            s &= $"Στο αρχείο excel στην {(i + 1).ToString}η γραμμή η στήλη 'Λογαριασμός' δεν έχει τιμή" & vbCrLf
+                            s &= $"Στο αρχείο excel στην {i + 1}η γραμμή η στήλη 'Λογαριασμός' δεν έχει τιμή" & vbCrLf
                         End If
                         If Λογαριασμός <> String.Empty Then
-                            Dim ee As fItemGID_and_fSpecialAccountGID = ΕύρεσηΕίδουςΛογαριασμού(Λογαριασμός)
-                            If ee IsNot Nothing Then
-                                Select Case ee.ΕίδοςΛογαριασμού
+                            Dim αντιστοίχιση As fItemGID_and_fSpecialAccountGID = ΕύρεσηΕίδουςΛογαριασμού(Λογαριασμός)
+                            If αντιστοίχιση IsNot Nothing Then
+                                Select Case αντιστοίχιση.ΕίδοςΛογαριασμού
                                     Case ΕίδοςΛογαριασμού.ΛογαριασμόςΕργαζομένου
                                         ' Employee-account rows are checked through the employee
                                         ' code mapping, which is the value the conversion uses for
                                         ' them.
-                                        If φερεFTradeAccountGID(dt(i).ΚωδικόςΕργαζόμενου) = String.Empty Then
+                                        If φερεFTradeAccountGID(γραμμές(i).ΚωδικόςΕργαζόμενου) = String.Empty Then
                                             s &= $"Δεν βρέθηκε '{Λογαριασμός}' στις αντιστοιχίσεις των <Εμπορικών λογαριασμών>" & vbCrLf
                                         End If
                                     Case Else
-                                        If ee.entersoft = String.Empty Then
+                                        If αντιστοίχιση.entersoft = String.Empty Then
                                             s &= $"Δεν βρέθηκε '{Λογαριασμός}' στις αντιστοιχίσεις των <Κωδικών οντοτήτων>" & vbCrLf
                                         End If
                                 End Select
@@ -168,24 +164,22 @@ Public Class uc_Form1
     ''' runs only after a conversion that got past validation without an exception.
     ''' </summary>
     Private Sub αποθήκευσηΠροεπιλογών()
-        Dim dt As προεπιλογέςClass = New προεπιλογέςClass
-        dt = dt.φέρε
-        If dt Is Nothing Then dt = New προεπιλογέςClass
-        With dt
+        Dim προ As προεπιλογέςClass = προεπιλογέςClass.φέρεΉΝέες()
+        With προ
             .ΑρχείοXLSx_ΑρθροEpsilon = epsilonnetΑρθρο_xlsxButtonEdit.EditValue.ToString
             .ΤύποςΠαραστατικού = τυποςΠαρTextEdit.EditValue.ToString
             .ΣειράΠαραστατικού = σειραTextEdit.EditValue.ToString
             .ΤύποςΓραμμής = τυποςΓραμμήςTextEdit.EditValue.ToString
             .ΑρχείοXML_ΑρθροEntersoft = entersoftΑρθρο_xlsxButtonEdit.EditValue.ToString
-            .ΑποθηκευσεΣεΑρχείο(dt)
+            .ΑποθηκευσεΣεΑρχείο(προ)
         End With
 
     End Sub
 
-    Private Sub epsilonnet_xlsxButtonEdit_EditValueChanged(sender As Object, e As EventArgs) Handles epsilonnetΑρθρο_xlsxButtonEdit.EditValueChanged
+    Private Sub epsilonnetΑρθρο_xlsxButtonEdit_EditValueChanged(sender As Object, e As EventArgs) Handles epsilonnetΑρθρο_xlsxButtonEdit.EditValueChanged
         ' Conversion is allowed only while the input path names an existing file.
-        Dim dt As String = My.MiveRa.πινακακια.mdl_πινακακια.φερεΚείμενο(epsilonnetΑρθρο_xlsxButtonEdit.EditValue, "")
-        If System.IO.File.Exists(dt) Then
+        Dim αρχείο As String = My.MiveRa.πινακακια.mdl_πινακακια.φερεΚείμενο(epsilonnetΑρθρο_xlsxButtonEdit.EditValue, "")
+        If System.IO.File.Exists(αρχείο) Then
             μετατροπηXLSxΣεXMLSimpleButton.Enabled = True
         Else
             μετατροπηXLSxΣεXMLSimpleButton.Enabled = False
@@ -198,18 +192,18 @@ Public Class uc_Form1
     ''' </summary>
     Private Sub ανοιγμαΦακέλουSimpleButton_Click(sender As Object, e As EventArgs) Handles ανοιγμαΦακέλουSimpleButton.Click
         Try
-            Dim dt As String = entersoftΑρθρο_xlsxButtonEdit.EditValue.ToString
-            Process.Start(dt)
+            Dim φάκελος As String = entersoftΑρθρο_xlsxButtonEdit.EditValue.ToString
+            Process.Start(φάκελος)
         Catch ex As Exception
 
         End Try
     End Sub
 
     Private Sub entersoftΑρθρο_xlsxButtonEdit_EditValueChanged(sender As Object, e As EventArgs) Handles entersoftΑρθρο_xlsxButtonEdit.EditValueChanged
-        Dim dt As String = My.MiveRa.πινακακια.mdl_πινακακια.φερεΚείμενο(entersoftΑρθρο_xlsxButtonEdit.EditValue, "")
-        If System.IO.File.Exists(dt) Then
-            Dim inputFN As String = System.IO.Path.GetDirectoryName(My.MiveRa.πινακακια.mdl_πινακακια.φερεΚείμενο(entersoftΑρθρο_xlsxButtonEdit.EditValue, ""))
-            If System.IO.Directory.Exists(inputFN) Then
+        Dim φάκελος As String = My.MiveRa.πινακακια.mdl_πινακακια.φερεΚείμενο(entersoftΑρθρο_xlsxButtonEdit.EditValue, "")
+        If System.IO.File.Exists(φάκελος) Then
+            Dim γονικόςΦάκελος As String = System.IO.Path.GetDirectoryName(φάκελος)
+            If System.IO.Directory.Exists(γονικόςΦάκελος) Then
                 ανοιγμαΦακέλουSimpleButton.Enabled = True
             Else
                 ανοιγμαΦακέλουSimpleButton.Enabled = False
@@ -263,20 +257,18 @@ Public Class uc_Form1
         Dim result As New List(Of String)
         Dim arthro_entersoft As TradeDocumentDS = Nothing
         Dim esfi As ESFIDocumentTrade = Nothing
-        Dim lineItems As New List(Of ESFILineItem)
-        Dim lineSpecialAccounts As New List(Of ESFILineSpecialAccount)
         Dim serializer As Xml.Serialization.XmlSerializer
-        Dim welos As String = ""
+        Dim κλειδίΟμάδας As String = ""
         Dim ksekinisa As Boolean = False
-        For Each GV As ExcelRecordClass In ΓραμμέςExcel
+        For Each γραμμή As ExcelRecordClass In ΓραμμέςExcel
             ' A document ends whenever the project code plus employee code differs from the
             ' previous row. Only adjacent rows merge, so the sort above is what keeps each
             ' employee and project pair in one document. For example, keys P1+E7, P1+E7, P2+E7
             ' give two documents.
-            If welos <> GV.Κωδικός & GV.ΚωδικόςΕργαζόμενου Then
+            If κλειδίΟμάδας <> γραμμή.Κωδικός & γραμμή.ΚωδικόςΕργαζόμενου Then
                 ' The document built so far is serialized only when the next group starts. The
                 ' last group is written after the loop.
-                If welos <> "" Then
+                If κλειδίΟμάδας <> "" Then
                     serializer = New System.Xml.Serialization.XmlSerializer(GetType(TradeDocumentDS))
                     Using writer As New StringWriter()
                         serializer.Serialize(writer, arthro_entersoft)
@@ -284,7 +276,7 @@ Public Class uc_Form1
                     End Using
                 End If
                 ksekinisa = True
-                welos = GV.Κωδικός & GV.ΚωδικόςΕργαζόμενου
+                κλειδίΟμάδας = γραμμή.Κωδικός & γραμμή.ΚωδικόςΕργαζόμενου
             Else
                 ksekinisa = False
             End If
@@ -296,51 +288,51 @@ Public Class uc_Form1
                 esfi = New ESFIDocumentTrade() With {
                     .FADDocumentTypeGID = ΦέρεΤύποΠαραστατικού(),
                     .FADDocumentSeriesGID = φέρεΣειράΠαραστατικού(),
-                    .FTradeAccountGID = φερεFTradeAccountGID(GV.ΚωδικόςΕργαζόμενου),
-                    .ADReasoning = $"{RTrim(GV.ΠεριγραφήΛογαριασμού)} {φερεfADProjectGID(GV.Κωδικός)}",
+                    .FTradeAccountGID = φερεFTradeAccountGID(γραμμή.ΚωδικόςΕργαζόμενου),
+                    .ADReasoning = $"{RTrim(γραμμή.ΠεριγραφήΛογαριασμού)} {φερεfADProjectGID(γραμμή.Κωδικός)}",
                     .ADRegistrationDate = φερεΗμερομηνία(),
-                    .FADProjectGID = φερεfADProjectGID(GV.Κωδικός)
+                    .FADProjectGID = φερεfADProjectGID(γραμμή.Κωδικός)
                 }
                 arthro_entersoft.ESFIDocumentTrade = esfi
                 arthro_entersoft.ESFILineItems = New List(Of ESFILineItem)
                 arthro_entersoft.ESFILineSpecialAccounts = New List(Of ESFILineSpecialAccount)
             End If
 
-            Dim ee As fItemGID_and_fSpecialAccountGID = ΕύρεσηΕίδουςΛογαριασμού(GV.Λογαριασμός)
-            If ee IsNot Nothing Then
-                Select Case ee.ΕίδοςΛογαριασμού
+            Dim αντιστοίχιση As fItemGID_and_fSpecialAccountGID = ΕύρεσηΕίδουςΛογαριασμού(γραμμή.Λογαριασμός)
+            If αντιστοίχιση IsNot Nothing Then
+                Select Case αντιστοίχιση.ΕίδοςΛογαριασμού
                     Case ΕίδοςΛογαριασμού.Λογαριασμός
                         Dim lineItem = New ESFILineItem With {
-                            .FItemGID = ee.entersoft,
-                            .LineType = φέρε5()
+                            .FItemGID = αντιστοίχιση.entersoft,
+                            .LineType = φέρεΤύποΓραμμής()
                 }
                         ' The line value is debit plus credit. Any '.' from the current culture
                         ' becomes ',', so 100.25 + 0 is written as "100,25".
-                        lineItem.TotalValue = Convert.ToString(GV.Χρέωση + GV.Πίστωση).Replace(".", ",")
+                        lineItem.TotalValue = Convert.ToString(γραμμή.Χρέωση + γραμμή.Πίστωση).Replace(".", ",")
                         arthro_entersoft.ESFILineItems.Add(lineItem)
                     Case ΕίδοςΛογαριασμού.ΕιδικόςΛογαριασμός
                         Dim lineSpecialAccount = New ESFILineSpecialAccount With {
-                        .FSpecialAccountGID = ee.entersoft
+                        .FSpecialAccountGID = αντιστοίχιση.entersoft
                         }
-                        lineSpecialAccount.SpecialAccountValue = Convert.ToString(GV.Χρέωση + GV.Πίστωση).Replace(".", ",")
+                        lineSpecialAccount.SpecialAccountValue = Convert.ToString(γραμμή.Χρέωση + γραμμή.Πίστωση).Replace(".", ",")
                         arthro_entersoft.ESFILineSpecialAccounts.Add(lineSpecialAccount)
                     ' Employee-account rows add no line, because the mapped employee code is
                     ' already the header's FTradeAccountGID.
                     Case ΕίδοςΛογαριασμού.ΛογαριασμόςΕργαζομένου
 
                     Case Else
-                        Dim s As String = $"Δεν βρέθηκε αντιστοίχιση για τον λογαριασμό {GV.Λογαριασμός}"
+                        Dim s As String = $"Δεν βρέθηκε αντιστοίχιση για τον λογαριασμό {γραμμή.Λογαριασμός}"
                         MessageBox.Show(s)
                 End Select
             Else
-                Dim s As String = $"Δεν βρέθηκε αντιστοίχιση για τον λογαριασμό {GV.Λογαριασμός}"
+                Dim s As String = $"Δεν βρέθηκε αντιστοίχιση για τον λογαριασμό {γραμμή.Λογαριασμός}"
                 MessageBox.Show(s)
             End If
 
             ' A missing employee mapping stops the conversion and discards the documents collected
             ' so far.
             If esfi.FTradeAccountGID = "" Then
-                Dim s As String = $"Η διαδικασία διακόπτεται.  Δεν βρέθηκε αντιστοίχιση για τον λογαριασμό {GV.ΚωδικόςΕργαζόμενου}"
+                Dim s As String = $"Η διαδικασία διακόπτεται.  Δεν βρέθηκε αντιστοίχιση για τον λογαριασμό {γραμμή.ΚωδικόςΕργαζόμενου}"
                 MessageBox.Show(s)
                 result.Clear()
                 Exit For
@@ -459,13 +451,13 @@ Public Class uc_Form1
     ''' The file is read again on each call.
     ''' </summary>
     Public Function ΕύρεσηΕίδουςΛογαριασμού(excelValue As String) As fItemGID_and_fSpecialAccountGID
-        Dim PathC As String = My.Application.Info.DirectoryPath & "\params\fItemGID_and_fSpecialAccountGID.xml"
+        Dim filePath As String = My.Application.Info.DirectoryPath & "\params\fItemGID_and_fSpecialAccountGID.xml"
 
         ' Δημιουργούμε ένα αντικείμενο XmlSerializer για την αποσειριοποίηση
         Dim serializer As New Xml.Serialization.XmlSerializer(GetType(List(Of fItemGID_and_fSpecialAccountGID)))
         ' Ανοίγουμε το αρχείο XML για ανάγνωση
         Dim items As List(Of fItemGID_and_fSpecialAccountGID)
-        Using reader As New System.IO.StreamReader(PathC)
+        Using reader As New System.IO.StreamReader(filePath)
             'Αποσειριοποιούμε το αρχείο XML και μετατρέπουμε τα δεδομένα σε λίστα
             items = serializer.Deserialize(reader)
         End Using
@@ -486,7 +478,7 @@ Public Class uc_Form1
         Return True
     End Function
 
-    Private Function φέρε5() As String
+    Private Function φέρεΤύποΓραμμής() As String
         Return τυποςΓραμμήςTextEdit.EditValue.ToString
     End Function
 
