@@ -12,11 +12,11 @@ Public Class uc_Form2
     ''' </summary>
     Public Sub New()
         Me.InitializeComponent()
-        Dim dt As προεπιλογέςClass = προεπιλογέςClass.φέρεΉΝέες()
-        epsilonnetΠληρωμές_csvButtonEdit.EditValue = dt.ΑρχείοCSV_ΠληρωμέςEpsilon
-        entersoftΠληρωμές_xmlButtonEdit.EditValue = dt.ΑρχείοXML_ΠληρωμέςEntersoft
-        τυποςΠαρTextEdit.EditValue = dt.FADDocumentTypeGID
-        σειραTextEdit.EditValue = dt.FADDocumentSeriesGID
+        Dim προ As προεπιλογέςClass = προεπιλογέςClass.φέρεΉΝέες()
+        epsilonnetΠληρωμές_csvButtonEdit.EditValue = προ.ΑρχείοCSV_ΠληρωμέςEpsilon
+        entersoftΠληρωμές_xmlButtonEdit.EditValue = προ.ΑρχείοXML_ΠληρωμέςEntersoft
+        τυποςΠαρTextEdit.EditValue = προ.FADDocumentTypeGID
+        σειραTextEdit.EditValue = προ.FADDocumentSeriesGID
         ΗμερομηνίαDateEdit.EditValue = Date.Today
     End Sub
 
@@ -34,9 +34,9 @@ Public Class uc_Form2
 
             Dim output As List(Of String) = μετέτρεψε_EpsilonCSV_Σε_EntersoftXML(recs)
             For i As Integer = 0 To output.Count - 1
-                xf_main.spl_δειξε($"Δημιουργεία XML...{i.ToString}/{output.Count.ToString}", output.Count - 1, 0, i, True)
-                Dim X As String = System.IO.Path.Combine(entersoftΠληρωμές_xmlButtonEdit.EditValue.ToString, $"ΠΛΗΡΩΜΗ_{Guid.NewGuid().ToString}.xml")
-                My.Computer.FileSystem.WriteAllText(X, output(i), False)
+                xf_main.spl_δειξε($"Δημιουργεία XML...{i}/{output.Count}", output.Count - 1, 0, i, True)
+                Dim αρχείοXML As String = System.IO.Path.Combine(entersoftΠληρωμές_xmlButtonEdit.EditValue.ToString, $"ΠΛΗΡΩΜΗ_{Guid.NewGuid()}.xml")
+                My.Computer.FileSystem.WriteAllText(αρχείοXML, output(i), False)
                 MemoEdit2.EditValue &= output(i) & vbCrLf & "-----------------------------------------------------------------------------------" & vbCrLf
             Next
             xf_main.spl_κλεισε()
@@ -74,17 +74,17 @@ Public Class uc_Form2
     ''' <summary>
     ''' Every missing field and mapping is listed in one dialog, and nothing is written then.
     ''' </summary>
-    Private Function ελεγχοςΕλλείψεωνΟΚ(dt As List(Of ExcelRecordClass)) As Boolean
+    Private Function ελεγχοςΕλλείψεωνΟΚ(γραμμές As List(Of ExcelRecordClass)) As Boolean
         Dim s As String = String.Empty
         If My.MiveRa.πινακακια.mdl_πινακακια.φερεΚείμενο(τυποςΠαρTextEdit.EditValue) = String.Empty Then s &= "Συμπληρώστε τύπο παραστατικού" & vbCrLf
         If My.MiveRa.πινακακια.mdl_πινακακια.φερεΚείμενο(σειραTextEdit.EditValue) = String.Empty Then s &= "Συμπληρώστε σειρά παραστατικού" & vbCrLf
         If ΗμερομηνίαDateEdit.EditValue Is Nothing Then s &= "Συμπληρώστε ημερομηνία" & vbCrLf
-        For i As Integer = 0 To dt.Count - 1
-            If φερεFTradeAccountGID(dt(i).ΚωδικόςΕργαζόμενου) = String.Empty Then
-                s &= $"Δεν βρέθηκε '{dt(i).ΚωδικόςΕργαζόμενου}' στις αντιστοιχίσεις των <Εμπορικών λογαριασμών>" & vbCrLf
+        For i As Integer = 0 To γραμμές.Count - 1
+            If φερεFTradeAccountGID(γραμμές(i).ΚωδικόςΕργαζόμενου) = String.Empty Then
+                s &= $"Δεν βρέθηκε '{γραμμές(i).ΚωδικόςΕργαζόμενου}' στις αντιστοιχίσεις των <Εμπορικών λογαριασμών>" & vbCrLf
             End If
-            If φερεFLiquidityAccountGID(dt(i).Λογαριασμός) = String.Empty Then
-                s &= $"Δεν βρέθηκε '{dt(i).Λογαριασμός}' στις αντιστοιχίσεις των <Χρηματικών λογαριασμών>" & vbCrLf
+            If φερεFLiquidityAccountGID(γραμμές(i).Λογαριασμός) = String.Empty Then
+                s &= $"Δεν βρέθηκε '{γραμμές(i).Λογαριασμός}' στις αντιστοιχίσεις των <Χρηματικών λογαριασμών>" & vbCrLf
             End If
         Next
         If s <> String.Empty Then
@@ -103,12 +103,12 @@ Public Class uc_Form2
         Dim result As New List(Of String)
         Dim προ As προεπιλογέςClass = προεπιλογέςClass.φέρεΉΝέες()
         Dim serializer As New Xml.Serialization.XmlSerializer(GetType(CashDocument))
-        For Each GV As ExcelRecordClass In Γραμμές
+        For Each γραμμή As ExcelRecordClass In Γραμμές
             Dim esfi As New ESFIDocumentCash With {
                 .Version = προ.Version,
                 .FADDocumentTypeGID = τυποςΠαρTextEdit.EditValue.ToString,
                 .FADDocumentSeriesGID = σειραTextEdit.EditValue.ToString,
-                .FTradeAccountGID = φερεFTradeAccountGID(GV.ΚωδικόςΕργαζόμενου),
+                .FTradeAccountGID = φερεFTradeAccountGID(γραμμή.ΚωδικόςΕργαζόμενου),
                 .ADRegistrationDate = Convert.ToDateTime(ΗμερομηνίαDateEdit.EditValue).ToString("yyyy-MM-dd"),
                 .ADReasoning = προ.ADReasoning
             }
@@ -116,12 +116,12 @@ Public Class uc_Form2
             Dim line As New ESFILineLiquidityAccount With {
                 .DocumentLineNumber = προ.DocumentLineNumber,
                 .LineType = προ.LineType,
-                .FLiquidityAccountGID = φερεFLiquidityAccountGID(GV.Λογαριασμός),
+                .FLiquidityAccountGID = φερεFLiquidityAccountGID(γραμμή.Λογαριασμός),
                 .LineKind = προ.LineKind,
-                .Reasoning = $"{GV.ΕπώνυμοΕργαζόμενου} {GV.ΌνομαΕργαζόμενου}",
-                .LiquidityValue = Convert.ToString(GV.Χρέωση).Replace(".", ","),
+                .Reasoning = $"{γραμμή.ΕπώνυμοΕργαζόμενου} {γραμμή.ΌνομαΕργαζόμενου}",
+                .LiquidityValue = Convert.ToString(γραμμή.Χρέωση).Replace(".", ","),
                 .CurrencyRate = Convert.ToString(προ.CurrencyRate).Replace(".", ","),
-                .CurrencyValue = Convert.ToString(GV.Χρέωση * προ.CurrencyRate).Replace(".", ","),
+                .CurrencyValue = Convert.ToString(γραμμή.Χρέωση * προ.CurrencyRate).Replace(".", ","),
                 .UDFValue1 = προ.UDFValue1,
                 .UDFValue2 = προ.UDFValue2,
                 .UDFValue3 = προ.UDFValue3,
@@ -168,13 +168,13 @@ Public Class uc_Form2
     End Function
 
     Private Sub αποθήκευσηΠροεπιλογών()
-        Dim dt As προεπιλογέςClass = προεπιλογέςClass.φέρεΉΝέες()
-        With dt
+        Dim προ As προεπιλογέςClass = προεπιλογέςClass.φέρεΉΝέες()
+        With προ
             .ΑρχείοCSV_ΠληρωμέςEpsilon = epsilonnetΠληρωμές_csvButtonEdit.EditValue.ToString
             .ΑρχείοXML_ΠληρωμέςEntersoft = entersoftΠληρωμές_xmlButtonEdit.EditValue.ToString
             .FADDocumentTypeGID = τυποςΠαρTextEdit.EditValue.ToString
             .FADDocumentSeriesGID = σειραTextEdit.EditValue.ToString
-            .ΑποθηκευσεΣεΑρχείο(dt)
+            .ΑποθηκευσεΣεΑρχείο(προ)
         End With
     End Sub
 

@@ -14,9 +14,9 @@ Public Class uc_fLiquidityAccountGID
     End Function
 
     Protected Overrides Sub αποθήκευσε(ByVal items As List(Of fLiquidityAccountGID))
-        Dim dt As προεπιλογέςClass = προεπιλογέςClass.φέρεΉΝέες()
-        dt._ΛογαριασμόςΤαμείουGUID = items
-        dt.ΑποθηκευσεΣεΑρχείο(dt)
+        Dim προ As προεπιλογέςClass = προεπιλογέςClass.φέρεΉΝέες()
+        προ._ΛογαριασμόςΤαμείουGUID = items
+        προ.ΑποθηκευσεΣεΑρχείο(προ)
     End Sub
 
 End Class

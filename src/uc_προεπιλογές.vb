@@ -11,8 +11,8 @@ Public Class uc_προεπιλογές
 
     Private Sub αποθηκευσηBarButtonItem_ItemClick(sender As Object, e As DevExpress.XtraBars.ItemClickEventArgs) Handles αποθηκευσηBarButtonItem.ItemClick
         Try
-            Dim dt As προεπιλογέςClass = CType(PropertyGridControl1.SelectedObject, προεπιλογέςClass)
-            dt.ΑποθηκευσεΣεΑρχείο(dt)
+            Dim προ As προεπιλογέςClass = CType(PropertyGridControl1.SelectedObject, προεπιλογέςClass)
+            προ.ΑποθηκευσεΣεΑρχείο(προ)
         Catch ex As Exception
             MsgBox(ex.ToString)
         End Try
